@@ -1,0 +1,95 @@
+Option Strict Off
+Option Explicit On
+Imports System.Data.OleDb
+Partial Friend Class Form1
+	Inherits System.Windows.Forms.Form
+	''' <summary>
+	''' Every control is declared WithEvents so that a method with a Handles clause for it is
+	''' attached automatically. Assigning a new instance to one of these fields detaches those
+	''' handlers from the old object and attaches them to the new one. Setting a field to Nothing
+	''' leaves its handlers unattached.
+	''' </summary>
+	Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+	Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+	Friend WithEvents Button1 As System.Windows.Forms.Button
+	Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+	Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem14 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem16 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem18 As System.Windows.Forms.MenuItem
+	Friend WithEvents MenuItem19 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem22 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem24 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
+	Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+	Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+	Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+	Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+	Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+	''' <summary>
+	''' The adapter runs a command only when that command is assigned to its SelectCommand,
+	''' InsertCommand, UpdateCommand or DeleteCommand. Declaring a command field here does not link
+	''' it to any adapter.
+	''' </summary>
+	Friend WithEvents OleDbDataAdapter1 As System.Data.OleDb.OleDbDataAdapter
+	Friend WithEvents DataSet11 As DataSet1
+	Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+	Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem26 As System.Windows.Forms.MenuItem
+	Friend WithEvents OleDbDataAdapter2 As System.Data.OleDb.OleDbDataAdapter
+	Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+	Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+	Friend WithEvents MenuItem27 As System.Windows.Forms.MenuItem
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem12 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem20 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBar1 As System.Windows.Forms.ToolBar
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton5 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton6 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton7 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton8 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton9 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton10 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton11 As System.Windows.Forms.ToolBarButton
+    ''' <summary>
+    ''' OLE DB binds parameters by position, not by name. The order of each command's Parameters
+    ''' must match the order of the ? markers in its text, or values land in the wrong columns.
+    ''' </summary>
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    ''' <summary>
+    ''' The adapters open and close this connection themselves when it is closed before a Fill or
+    ''' Update.
+    ''' </summary>
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+End Class
