@@ -92,4 +92,22 @@ Partial Friend Class Form1
     Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+
+	<System.STAThread()> Shared Sub Main()
+		Application.Run(New Form1)
+	End Sub
+
+	Public Sub New()
+		InitializeComponent()
+	End Sub
+
+	Private Sub InitializeComponent()
+		MenuItem16 = New MenuItem("使用说明")
+		MenuItem18 = New MenuItem("关于")
+		MenuItem19 = New MenuItem("学校主页")
+		MenuItem3 = New MenuItem("帮助", New MenuItem() {MenuItem16, MenuItem18, MenuItem19})
+		MainMenu1 = New MainMenu(New MenuItem() {MenuItem3})
+		Menu = MainMenu1
+		Text = "外语学校管理系统"
+	End Sub
 End Class

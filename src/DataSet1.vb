@@ -1,0 +1,3 @@
+Friend Class DataSet1
+    Inherits DataSet
+End Class
