@@ -102,11 +102,42 @@ Partial Friend Class Form1
 	End Sub
 
 	Private Sub InitializeComponent()
+		OleDbConnection1 = New OleDbConnection With {.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=外语学校.mdb"}
+		OleDbSelectCommand1 = New OleDbCommand("SELECT 学号, 姓名 FROM 学员", OleDbConnection1)
+		OleDbInsertCommand1 = New OleDbCommand("INSERT INTO 学员 (姓名) VALUES (?)", OleDbConnection1)
+		OleDbInsertCommand1.Parameters.Add("姓名", OleDbType.VarWChar, 50, "姓名")
+		OleDbUpdateCommand1 = New OleDbCommand("UPDATE 学员 SET 姓名 = ? WHERE 学号 = ?", OleDbConnection1)
+		OleDbUpdateCommand1.Parameters.Add("姓名", OleDbType.VarWChar, 50, "姓名")
+		OleDbUpdateCommand1.Parameters.Add("学号", OleDbType.Integer, 0, "学号")
+		OleDbDeleteCommand1 = New OleDbCommand("DELETE FROM 学员 WHERE 学号 = ?", OleDbConnection1)
+		OleDbDeleteCommand1.Parameters.Add("学号", OleDbType.Integer, 0, "学号")
+		OleDbDataAdapter1 = New OleDbDataAdapter With {.SelectCommand = OleDbSelectCommand1, .InsertCommand = OleDbInsertCommand1,
+			.UpdateCommand = OleDbUpdateCommand1, .DeleteCommand = OleDbDeleteCommand1}
+		DataSet11 = New DataSet1
+		TextBox17 = New TextBox With {.Location = New Point(8, 8)}
+		TextBox17.DataBindings.Add("Text", DataSet11, "学员.姓名", False, DataSourceUpdateMode.OnPropertyChanged)
+		Button1 = New Button With {.Text = "保存", .Location = New Point(8, 40)}
+		Controls.AddRange(New Control() {TextBox17, Button1})
+		MenuItem7 = New MenuItem("载入")
+		MenuItem8 = New MenuItem("保存")
+		MenuItem9 = New MenuItem("添加")
+		MenuItem10 = New MenuItem("删除")
+		MenuItem11 = New MenuItem("取消修改")
+		MenuItem12 = New MenuItem("退出")
+		MenuItem1 = New MenuItem("数据", New MenuItem() {MenuItem7, MenuItem8, MenuItem9, MenuItem10, MenuItem11, MenuItem12})
+		MenuItem13 = New MenuItem("第一条")
+		MenuItem14 = New MenuItem("上一条")
+		MenuItem15 = New MenuItem("下一条")
+		MenuItem17 = New MenuItem("最后一条")
+		MenuItem2 = New MenuItem("记录", New MenuItem() {MenuItem13, MenuItem14, MenuItem15, MenuItem17})
+		MenuItem27 = New MenuItem("刷新")
+		ContextMenu1 = New ContextMenu(New MenuItem() {MenuItem27})
+		ContextMenu = ContextMenu1
 		MenuItem16 = New MenuItem("使用说明")
 		MenuItem18 = New MenuItem("关于")
 		MenuItem19 = New MenuItem("学校主页")
 		MenuItem3 = New MenuItem("帮助", New MenuItem() {MenuItem16, MenuItem18, MenuItem19})
-		MainMenu1 = New MainMenu(New MenuItem() {MenuItem3})
+		MainMenu1 = New MainMenu(New MenuItem() {MenuItem1, MenuItem2, MenuItem3})
 		Menu = MainMenu1
 		Text = "外语学校管理系统"
 	End Sub
