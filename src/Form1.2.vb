@@ -39,4 +39,12 @@ Partial Friend Class Form1
             If sender Is MenuItem17 Then .Position = .Count - 1
         End With
     End Sub
+
+    Private Sub MenuItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem22.Click
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then DataSet11.WriteXml(SaveFileDialog1.FileName)
+    End Sub
+
+    Private Sub MenuItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then DataSet11.ReadXml(OpenFileDialog1.FileName)
+    End Sub
 End Class

@@ -124,7 +124,11 @@ Partial Friend Class Form1
 		MenuItem10 = New MenuItem("删除")
 		MenuItem11 = New MenuItem("取消修改")
 		MenuItem12 = New MenuItem("退出")
-		MenuItem1 = New MenuItem("数据", New MenuItem() {MenuItem7, MenuItem8, MenuItem9, MenuItem10, MenuItem11, MenuItem12})
+		MenuItem22 = New MenuItem("导出...")
+		MenuItem26 = New MenuItem("导入...")
+		SaveFileDialog1 = New SaveFileDialog
+		OpenFileDialog1 = New OpenFileDialog
+		MenuItem1 = New MenuItem("数据", New MenuItem() {MenuItem7, MenuItem8, MenuItem9, MenuItem10, MenuItem11, MenuItem22, MenuItem26, MenuItem12})
 		MenuItem13 = New MenuItem("第一条")
 		MenuItem14 = New MenuItem("上一条")
 		MenuItem15 = New MenuItem("下一条")

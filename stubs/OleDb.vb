@@ -37,13 +37,13 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Public SelectCommand, InsertCommand, UpdateCommand, DeleteCommand As OleDbCommand
 
-        Public Function Fill(dataSet As DataSet, srcTable As String) As Integer
-            Return Sqlite().Fill(dataSet, srcTable)
-        End Function
+        Public Sub Fill(dataSet As DataSet, srcTable As String)
+            Sqlite().Fill(dataSet, srcTable)
+        End Sub
 
-        Public Function Update(dataSet As DataSet, srcTable As String) As Integer
-            Return Sqlite().Update(dataSet, srcTable)
-        End Function
+        Public Sub Update(dataSet As DataSet, srcTable As String)
+            Sqlite().Update(dataSet, srcTable)
+        End Sub
 
         ' A new file gets its tables from the schema beside it: same name, .sql.
         Private Function Sqlite() As SqliteDataAdapter

@@ -56,6 +56,18 @@ Module Tests
         f.MenuItem11.PerformClick()
         Check("取消修改", f.TextBox17.Text = "王五")
 
+        Dim file = "students.xml"
+        IO.File.Delete(file)
+        Dim accept As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler accept.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).AcceptButton?.PerformClick()
+        f.SaveFileDialog1.FileName = file
+        f.MenuItem22.PerformClick()
+        f.OpenFileDialog1.FileName = file
+        f.MenuItem26.PerformClick()
+        f.MenuItem8.PerformClick()
+        f = Loaded()
+        Check("导出, 导入", f.BindingContext(f.DataSet11, "学员").Count = 2)
+
         Console.WriteLine($"{passed} passed, {failed} failed")
         If failed > 0 Then Environment.Exit(1)
     End Sub
