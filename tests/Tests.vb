@@ -56,7 +56,7 @@ Module Tests
         f.MenuItem11.PerformClick()
         Check("取消修改", f.TextBox17.Text = "王五")
 
-        Dim file = "students.xml"
+        Dim file = IO.Path.GetFullPath("students.xml")
         IO.File.Delete(file)
         Dim accept As New Timer With {.Interval = 300, .Enabled = True}
         AddHandler accept.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).AcceptButton?.PerformClick()
